@@ -3,9 +3,6 @@ Imports System.IO
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    'VozDaPI function to talk Declaration
-    Private Declare Function DapiSpeak Lib "vzdapi.dll" (ByVal txt As String, ByVal Timeout As Integer) As Boolean
-
 #Region "Main Window Controls"
 
     Private Sub DeleteNameToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteNameToolStripMenuItem.Click 'Delete Name

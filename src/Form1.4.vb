@@ -2,12 +2,6 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' A Declare without Ansi, Unicode or Auto passes its String arguments as ANSI text.
-    ''' </summary>
-    Private Declare Function DapiSpeak Lib "vzdapi.dll" (ByVal txt As String, ByVal Timeout As Integer) As Boolean
-    Private Declare Function DapiESP Lib "vzdapi.dll" (ByVal Avatar As String, ByVal txt As String, ByVal Timeout As Integer) As Boolean
-
-    ''' <summary>
     ''' Moves the selected winners back to New Names, asking for a Yes on each name, then saves New
     ''' Names.rbu and Winners.rbu.
     ''' </summary>
