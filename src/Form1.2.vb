@@ -420,15 +420,15 @@ Partial Public Class Form1
     ''' <summary>
     ''' Cancelling and setting NewWidth to the current width keeps the column at its present size.
     ''' </summary>
-    Private Sub ListView1_ColumnWidthChanging(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnWidthChangingEventArgs)
+    Private Sub ListView1_ColumnWidthChanging(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnWidthChangingEventArgs) Handles ListView1.ColumnWidthChanging
         e.Cancel = True
         e.NewWidth = ListView1.Columns(e.ColumnIndex).Width
     End Sub
-    Private Sub ListView2_ColumnWidthChanging(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnWidthChangingEventArgs)
+    Private Sub ListView2_ColumnWidthChanging(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnWidthChangingEventArgs) Handles ListView2.ColumnWidthChanging
         e.Cancel = True
         e.NewWidth = ListView2.Columns(e.ColumnIndex).Width
     End Sub
-    Private Sub ListView3_ColumnWidthChanging(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnWidthChangingEventArgs)
+    Private Sub ListView3_ColumnWidthChanging(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnWidthChangingEventArgs) Handles ListView3.ColumnWidthChanging
         e.Cancel = True
         e.NewWidth = ListView3.Columns(e.ColumnIndex).Width
     End Sub
