@@ -49,7 +49,12 @@ Public MustInherit Class FormTest
 
     ''' <summary>Raises the control's own MouseClick, as a left click does.</summary>
     Protected Shared Sub MouseClick(control As Control)
-        GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+        Raise(control, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+    End Sub
+
+    ''' <summary>Raises an event of the control through its protected On... method.</summary>
+    Protected Shared Sub Raise(control As Object, method As String, args As EventArgs)
+        control.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {args})
     End Sub
 
     ''' <summary>
