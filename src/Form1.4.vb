@@ -26,7 +26,7 @@ Partial Public Class Form1
                 Dim holder2 As Integer
                 Dim holder As String
 
-                holder2 = ListView3.FocusedItem.Index
+                holder2 = myitem.Index
                 holder = ListView3.Items.Item(holder2).SubItems.Item(0).Text
 
                 ListView1.Items.Add(holder)
@@ -207,7 +207,7 @@ Partial Public Class Form1
                 Dim holder2 As Integer
                 Dim holder As String
 
-                holder2 = ListView2.FocusedItem.Index
+                holder2 = myitem.Index
                 holder = ListView2.Items.Item(holder2).SubItems.Item(0).Text
 
                 ListView1.Items.Add(holder)
@@ -296,7 +296,7 @@ Partial Public Class Form1
                 Dim holder2 As Integer
                 Dim holder As String
 
-                holder2 = ListView3.FocusedItem.Index
+                holder2 = myitem.Index
                 holder = ListView3.Items.Item(holder2).SubItems.Item(0).Text
 
                 ListView2.Items.Add(holder)
