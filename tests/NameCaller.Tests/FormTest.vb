@@ -17,10 +17,7 @@ Public MustInherit Class FormTest
         For Each name As String In {"New Names.rbu", "Called.rbu", "Winners.rbu", "Boxes.rbu"}
             File.Delete(name)
         Next
-        Settings.WelcomeTo = "Name Caller"
-        Settings.RegisterSymbol = "$"
-        Settings.AlwaysOnTop = "Yes"
-        Settings.ShowHideWindow = "Yes"
+        Settings.Reset()
         Restart()
     End Sub
 

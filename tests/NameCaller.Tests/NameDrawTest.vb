@@ -48,7 +48,7 @@ Public Class NameDrawTest
         Say("ESP from Bob: $", "ESP from Ann: hi $ there")
         MouseClick(Form.btnGetRegisters)
         Assert.Equal({"Ann", "Bob"}, Names(Form.ListView1))
-        Assert.Equal({"Ann", "Bob"}, Saved("New Names.rbu"))
+        Assert.Equal({"Ann|", "Bob|"}, File.ReadAllLines("New Names.rbu"))
         Assert.Equal("New Names  2", Form.ListView1.Columns(0).Text)
         Assert.Equal({"ESP to Ann: You are registered! Good Luck ´", "ESP to Bob: You are registered! Good Luck ´"},
                      ChatLines(start + 2))

@@ -47,8 +47,7 @@ Public Class StartAndExitTest
             Assert.Equal({"Exit Name Caller?"}, Answering(DialogResult.No, ask))
             Assert.True(Form.Visible)
         Next
-        Settings.Reload()
-        Assert.Equal(New Point(150, 120), Settings.WindowPosition)
+        Assert.Equal(New Point(150, 120), New Name_Caller.My.MySettings().WindowPosition)
         Assert.Equal({"Exit Name Caller?"}, Answering(DialogResult.Yes, Sub() Form.Close()))
         Assert.True(Form.IsDisposed)
         Assert.False(Form.NotifyIcon1.Visible)
