@@ -225,79 +225,79 @@ Partial Public Class Form1
 
 
         Try
-            Dim fileReader As System.IO.StreamReader
-            fileReader = New System.IO.StreamReader("Boxes.rbu")
-            Dim CheckLine As String = fileReader.ReadLine
-            ' The first line of Boxes.rbu holds at least nine fields split on "#": 0 the prize order
-            ' list, 1 the prize names, 2 and 3 the ordered and random flags, 4 prizes active, 5
-            ' enabled button names, 6 the caller flag, 7 the last button's text, 8 the last prize.
-            ' A missing file or a shorter line is reported like the name files above, and the box
-            ' caller is then left as it is.
-            Dim CheckArray() As String = CheckLine.Split("#")
-            ' The field text is converted to Boolean, so it must read "True" or "False". The ordered
-            ' flag wins: when both are true, only the ordered list is filled.
-            If CheckArray(2) = True Then
-                Recover.lstPrizeIndex.AddRange(CheckArray(0).Split(","))
-                Recover.addPrizeFlag = CheckArray(2)
-            ElseIf CheckArray(3) = True Then
-                Recover.lstPrizeRandom.AddRange(CheckArray(0).Split(","))
-                Recover.addPrizeRandomFlag = CheckArray(3)
-            End If
-            If CheckArray(4) = True Then
-                CheckBoxActivatePrizes.Checked = True
-                RichTextBoxAddPrizes.Enabled = True
-            Else
-                CheckBoxActivatePrizes.Checked = False
-                RichTextBoxAddPrizes.Enabled = False
-            End If
-
-            Dim ctrlButton As Button
-
-
-            ' Every control in the panel is assigned to a Button, so the panel must hold only buttons.
-            For i As Integer = pnlButtons.Controls.Count - 1 To 0 Step -1
-                ctrlButton = pnlButtons.Controls(i)
-                ' This is a substring test on the whole field, so a button is enabled if its text
-                ' appears anywhere in it. For example, "Red" matches a field holding "DarkRed".
-                If CheckArray(5).Contains(ctrlButton.Text) Then
-                    ctrlButton.Enabled = True
-                    ' The button's text doubles as its colour name, so renaming a button changes the
-                    ' colour it gets back.
-                    ctrlButton.BackColor = Color.FromName(ctrlButton.Text)
-
-                    ' On a black background the default text colour is unreadable, so the black button
-                    ' gets a lighter fore colour.
-                    If btnBlack.BackColor = Color.Black Then btnBlack.ForeColor = SystemColors.ControlDarkDark
-
-                Else
-                    ctrlButton.Enabled = False
-                End If
-                ' The context menu is attached only when a button matches the last called one, so that
-                ' menu has a button to act on.
-                If ctrlButton.Text = CheckArray(7) Then
-                    Recover.previousButton = ctrlButton
-                    pnlButtons.ContextMenuStrip = ContextMenuStrip4
-                    Recover.previousPrize = CheckArray(8)
-                End If
-            Next
-
-            RichTextBoxAddPrizes.Clear()
-            ' Prize names are split on commas, so a prize name cannot contain a comma. The same list
-            ' also fills lstPrizes.
-            RichTextBoxAddPrizes.Lines = CheckArray(1).Split(",")
-            Recover.lstPrizes.AddRange(CheckArray(1).Split(","))
-
-            Recover.flagCaller = CheckArray(6)
-            fileReader.Close()
-            ' After recovery the box round counts as already started. Starting again and adding prizes
-            ' stay disabled, while calling, undo and reset are enabled.
-            btnStartBoxCaller.Enabled = False
-            btnCallBoxes.Enabled = True
-            btnUndo.Enabled = True
-            btnReset.Enabled = True
-            btnAddPrizesInOrder.Enabled = False
-            btnAddPrizesRandomly.Enabled = False
+        Dim fileReader As System.IO.StreamReader
+        fileReader = New System.IO.StreamReader("Boxes.rbu")
+        Dim CheckLine As String = fileReader.ReadLine
+        ' The first line of Boxes.rbu holds at least nine fields split on "#": 0 the prize order
+        ' list, 1 the prize names, 2 and 3 the ordered and random flags, 4 prizes active, 5
+        ' enabled button names, 6 the caller flag, 7 the last button's text, 8 the last prize.
+        ' A missing file or a shorter line is reported like the name files above, and the box
+        ' caller is then left as it is.
+        Dim CheckArray() As String = CheckLine.Split("#")
+        ' The field text is converted to Boolean, so it must read "True" or "False". The ordered
+        ' flag wins: when both are true, only the ordered list is filled.
+        If CheckArray(2) = True Then
+            Recover.lstPrizeIndex.AddRange(CheckArray(0).Split(","))
+            Recover.addPrizeFlag = CheckArray(2)
+        ElseIf CheckArray(3) = True Then
+            Recover.lstPrizeRandom.AddRange(CheckArray(0).Split(","))
+            Recover.addPrizeRandomFlag = CheckArray(3)
+        End If
+        If CheckArray(4) = True Then
+            CheckBoxActivatePrizes.Checked = True
+            RichTextBoxAddPrizes.Enabled = True
+        Else
+            CheckBoxActivatePrizes.Checked = False
             RichTextBoxAddPrizes.Enabled = False
+        End If
+
+        Dim ctrlButton As Button
+
+
+        ' Every control in the panel is assigned to a Button, so the panel must hold only buttons.
+        For i As Integer = pnlButtons.Controls.Count - 1 To 0 Step -1
+            ctrlButton = pnlButtons.Controls(i)
+            ' This is a substring test on the whole field, so a button is enabled if its text
+            ' appears anywhere in it. For example, "Red" matches a field holding "DarkRed".
+            If CheckArray(5).Contains(ctrlButton.Text) Then
+                ctrlButton.Enabled = True
+                ' The button's text doubles as its colour name, so renaming a button changes the
+                ' colour it gets back.
+                ctrlButton.BackColor = Color.FromName(ctrlButton.Text)
+
+                ' On a black background the default text colour is unreadable, so the black button
+                ' gets a lighter fore colour.
+                If btnBlack.BackColor = Color.Black Then btnBlack.ForeColor = SystemColors.ControlDarkDark
+
+            Else
+                ctrlButton.Enabled = False
+            End If
+            ' The context menu is attached only when a button matches the last called one, so that
+            ' menu has a button to act on.
+            If ctrlButton.Text = CheckArray(7) Then
+                Recover.previousButton = ctrlButton
+                pnlButtons.ContextMenuStrip = ContextMenuStrip4
+                Recover.previousPrize = CheckArray(8)
+            End If
+        Next
+
+        RichTextBoxAddPrizes.Clear()
+        ' Prize names are split on commas, so a prize name cannot contain a comma. The same list
+        ' also fills lstPrizes.
+        RichTextBoxAddPrizes.Lines = CheckArray(1).Split(",")
+        Recover.lstPrizes.AddRange(CheckArray(1).Split(","))
+
+        Recover.flagCaller = CheckArray(6)
+        fileReader.Close()
+        ' After recovery the box round counts as already started. Starting again and adding prizes
+        ' stay disabled, while calling, undo and reset are enabled.
+        btnStartBoxCaller.Enabled = False
+        btnCallBoxes.Enabled = True
+        btnUndo.Enabled = True
+        btnReset.Enabled = True
+        btnAddPrizesInOrder.Enabled = False
+        btnAddPrizesRandomly.Enabled = False
+        RichTextBoxAddPrizes.Enabled = False
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
