@@ -23,7 +23,7 @@ Public MustInherit Class FormTest
 
     ''' <summary>
     ''' Opens the main window anew, as a new start of the program does: the box caller's shared
-    ''' state is back to its first values, and the saved settings are read again.
+    ''' state is back to its first values, and the settings are applied again.
     ''' </summary>
     Protected Sub Restart()
         Settings.TalkDelay = 0.1

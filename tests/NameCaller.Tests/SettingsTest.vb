@@ -59,8 +59,6 @@ Public Class SettingsTest
         Assert.Equal("Good luck ³´", New Name_Caller.My.MySettings().MacroThree)
         Assert.Equal("Good luck ³´", Form.ToolTip1.GetToolTip(Form.btnMacro3))
         Assert.Equal("", Settings.MacroOne)
-        Settings.MacroThree = ""
-        Settings.Save()
     End Sub
 
     <Fact>

@@ -25,7 +25,6 @@ Public Class StartAndExitTest
         Assert.False(Form.AlwaysOnTopToolStripMenuItem.Checked)
         Assert.Equal(Form.GroupBox_settings.Top, Form.ClientSize.Height)
         Assert.Equal("Hello", Form.ToolTip1.GetToolTip(Form.btnMacro2))
-        Settings.MacroTwo = ""
     End Sub
 
     <Fact>

@@ -33,9 +33,6 @@ Public Class ViewAndMacroTest
         For n As Integer = 1 To 16
             MouseClick(Form.Controls.Find("btnMacro" & n, True).Single())
         Next
-        For n As Integer = 1 To 16
-            CallByName(Settings, "Macro" & settingNames(n - 1), CallType.Let, "")
-        Next
         Dim expected = Enumerable.Range(1, 16).SelectMany(Function(n) {"Host: Macro " & n, "Host: line two"})
         Assert.Equal(expected, ChatLines())
     End Sub
