@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Each test starts from a fresh main window, Form1's default instance as the program opens
 ''' it, with the world-client stand-in writing to an empty chat file in a temporary folder, no
