@@ -431,12 +431,15 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Only flagCaller is reset here. The Recover lists, prize flags, previousButton and
-    ''' previousPrize keep their values.
+    ''' Only flagCaller and the random prize pool are reset here. The pool is refilled from
+    ''' lstPrizes, so the next round can draw every prize again. The other Recover lists, prize
+    ''' flags, previousButton and previousPrize keep their values.
     ''' </summary>
     Private Sub btnReset_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnReset.MouseClick
         Try
             Recover.flagCaller = False 'resets the name calling flag
+            Recover.lstPrizeRandom.Clear()
+            Recover.lstPrizeRandom.AddRange(Recover.lstPrizes)
             btnStartBoxCaller.Enabled = True 'enables the pack boxes button
             btnCallBoxes.Enabled = False 'disables the call boxes
             btnUndo.Enabled = False 'disables the undo box button

@@ -97,6 +97,21 @@ Public Class BoxCallerTest
     End Sub
 
     <Fact>
+    Public Sub ResetPutsEveryPrizeBackInTheRandomPool()
+        Form.CheckBoxActivatePrizes.Checked = True
+        Form.RichTextBoxAddPrizes.Text = "TV"
+        Form.btnAddPrizesRandomly.PerformClick()
+        For round As Integer = 1 To 2
+            MouseClick(Form.btnRed)
+            MouseClick(Form.btnStartBoxCaller)
+            MouseClick(Form.btnCallBoxes)
+            MouseClick(Form.btnRed)
+            Assert.Equal("Host: You have selected the Red Box - TV", ChatLines().Last())
+            MouseClick(Form.btnReset)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub AddRandomlyDropsBlankLinesAndSavesThePrizes()
         Form.CheckBoxActivatePrizes.Checked = True
         Assert.True(Form.RichTextBoxAddPrizes.Enabled)
