@@ -538,6 +538,7 @@ Partial Public Class Form1
         If RichTextBoxAddPrizes.Lines.Count <= 12 Then
             Recover.addPrizeFlag = True
             Recover.addPrizeRandomFlag = False
+            Recover.lstPrizes.Clear()
             For Each prize As String In RichTextBoxAddPrizes.Lines
                 Recover.lstPrizes.Add(prize)
             Next
@@ -565,9 +566,11 @@ Partial Public Class Form1
         If RichTextBoxAddPrizes.Lines.Count <= 12 Then
             Recover.addPrizeRandomFlag = True
             Recover.addPrizeFlag = False
+            Recover.lstPrizeRandom.Clear()
+            Recover.lstPrizes.Clear()
             For Each prize As String In RichTextBoxAddPrizes.Lines
-                ' Random mode fills both lists. lstPrizeRandom shrinks as prizes are picked, while
-                ' lstPrizes keeps the full list for the save.
+                ' Random mode fills both lists afresh. lstPrizeRandom shrinks as prizes are
+                ' picked, while lstPrizes keeps the full list for the save.
                 Recover.lstPrizeRandom.Add(prize)
                 Recover.lstPrizes.Add(prize)
             Next

@@ -112,6 +112,18 @@ Public Class BoxCallerTest
     End Sub
 
     <Fact>
+    Public Sub AddingPrizesAgainReplacesTheEarlierOnes()
+        Form.RichTextBoxAddPrizes.Text = "TV" & vbLf & "Car"
+        For Each add As Button In {Form.btnAddPrizesRandomly, Form.btnAddPrizesRandomly, Form.btnAddPrizesInOrder}
+            Form.CheckBoxActivatePrizes.Checked = False
+            Form.CheckBoxActivatePrizes.Checked = True
+            add.PerformClick()
+        Next
+        Assert.Equal({"TV", "Car"}, Form1.Recover.lstPrizeRandom)
+        Assert.StartsWith("#TV,Car#True#False#True#", File.ReadAllLines("Boxes.rbu")(0))
+    End Sub
+
+    <Fact>
     Public Sub AddRandomlyDropsBlankLinesAndSavesThePrizes()
         Form.CheckBoxActivatePrizes.Checked = True
         Assert.True(Form.RichTextBoxAddPrizes.Enabled)
