@@ -92,14 +92,20 @@ Public Class ListMenuTest
     End Sub
 
     <Fact>
-    Public Sub MovingOneOfSeveralSelectedWinnersMovesThatName()
-        Fill(Form.ListView3, "Ann", "Bob", "Cid")
-        Form.ListView3.Items(0).Selected = True
-        Form.ListView3.Items(2).Selected = True
-        Form.ListView3.Items(2).Focused = True
-        Dim answers As New Queue(Of DialogResult)({DialogResult.Yes, DialogResult.No})
-        WithDialogs(Sub(box) box.DialogResult = answers.Dequeue(), Sub() Form.MoveNameToNewNamesToolStripMenuItem.PerformClick())
-        Assert.Equal({"Ann"}, Names(Form.ListView1))
-        Assert.Equal({"Bob", "Cid"}, Names(Form.ListView3))
+    Public Sub MovingOneOfSeveralSelectedNamesMovesThatName()
+        For Each move In {Tuple.Create(Form.ListView2, Form.MoveNameToNewNamesToolStripMenuItem1, Form.ListView1),
+                          Tuple.Create(Form.ListView3, Form.MoveNameToNewNamesToolStripMenuItem, Form.ListView1),
+                          Tuple.Create(Form.ListView3, Form.MoveNameToCalledToolStripMenuItem, Form.ListView2)}
+            move.Item1.Items.Clear()
+            move.Item3.Items.Clear()
+            Fill(move.Item1, "Ann", "Bob", "Cid")
+            move.Item1.Items(0).Selected = True
+            move.Item1.Items(2).Selected = True
+            move.Item1.Items(2).Focused = True
+            Dim answers As New Queue(Of DialogResult)({DialogResult.Yes, DialogResult.No})
+            WithDialogs(Sub(box) box.DialogResult = answers.Dequeue(), Sub() move.Item2.PerformClick())
+            Assert.Equal({"Ann"}, Names(move.Item3))
+            Assert.Equal({"Bob", "Cid"}, Names(move.Item1))
+        Next
     End Sub
 End Class
