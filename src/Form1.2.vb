@@ -388,7 +388,7 @@ Partial Public Class Form1
 
             Try
                 ' Read from the file
-                Dim objReader As New System.IO.StreamReader(System.Windows.Forms.Application.StartupPath & "\New Names.rbu")
+                Dim objReader As New System.IO.StreamReader("New Names.rbu")
                 Dim mystr As String = ""
                 Dim mystr1 As String = ""
                 Do While objReader.Peek() <> -1

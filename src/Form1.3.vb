@@ -147,10 +147,9 @@ Partial Public Class Form1
 
         'Recover Players for ListView1
         Try
-            ' Reads use the start-up folder, but every write uses a bare file name that resolves
-            ' against the working directory. The two refer to the same file only when the program
-            ' runs from its own folder.
-            Dim myReader = New StreamReader(Application.StartupPath & "\" & "New Names.rbu")
+            ' Reads and writes use the bare file name, so both resolve against the working
+            ' directory.
+            Dim myReader = New StreamReader("New Names.rbu")
             Dim strLine = ""
             Dim strRead = ""
             Do While myReader.Peek() <> -1
@@ -170,7 +169,7 @@ Partial Public Class Form1
 
         'Recover Players for ListView2
         Try
-            Dim myReader = New StreamReader(Application.StartupPath & "\" & "Called.rbu")
+            Dim myReader = New StreamReader("Called.rbu")
             Dim strLine = ""
             Dim strRead = ""
             Do While myReader.Peek() <> -1
@@ -188,7 +187,7 @@ Partial Public Class Form1
 
         'Recover Players for ListView3
         Try
-            Dim myReader = New StreamReader(Application.StartupPath & "\" & "Winners.rbu")
+            Dim myReader = New StreamReader("Winners.rbu")
             Dim strLine = ""
             Dim strRead = ""
             Do While myReader.Peek() <> -1
@@ -224,8 +223,8 @@ Partial Public Class Form1
         ListView3.Sorting = Windows.Forms.SortOrder.None
 
 
-        Try
         Dim fileReader As System.IO.StreamReader
+        Try
         fileReader = New System.IO.StreamReader("Boxes.rbu")
         Dim CheckLine As String = fileReader.ReadLine
         ' The first line of Boxes.rbu holds at least nine fields split on "#": 0 the prize order
@@ -299,6 +298,7 @@ Partial Public Class Form1
         btnAddPrizesRandomly.Enabled = False
         RichTextBoxAddPrizes.Enabled = False
         Catch ex As Exception
+            If fileReader IsNot Nothing Then fileReader.Close()
             MessageBox.Show(ex.Message)
         End Try
 
@@ -340,7 +340,7 @@ Partial Public Class Form1
         Dim LineCount As Integer
         Try
             'Read Players from Winners.rbu and speak them
-            Dim myReader = New StreamReader(Application.StartupPath & "\" & "Winners.rbu")
+            Dim myReader = New StreamReader("Winners.rbu")
             Dim strLine = ""
             Dim strRead = ""
             Do While myReader.Peek() <> -1
@@ -548,7 +548,7 @@ Partial Public Class Form1
         Dim LineCount As Integer
         Try
             'Read Players from Called.rbu and speak them
-            Dim myReader = New StreamReader(Application.StartupPath & "\" & "Called.rbu")
+            Dim myReader = New StreamReader("Called.rbu")
             Dim strLine = ""
             Dim strRead = ""
             Do While myReader.Peek() <> -1
