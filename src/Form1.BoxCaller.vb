@@ -55,15 +55,11 @@ Partial Public Class Form1
                     ' CreateText overwrites the file in the current working directory. Each
                     ' remaining name goes on its own line followed by "|".
                     Dim sw As StreamWriter = File.CreateText("New Names.rbu")
-                    Dim aa As String = ""
-                    Dim bb As String = ""
 
                     For i As Integer = 0 To ListView1.Items.Count - 1
                         Dim Item As ListViewItem
                         Item = ListView1.Items(i)
-                        aa = Item.SubItems(0).Text & "|"
-                        bb = aa
-                        sw.WriteLine(bb) 'Writes it in the file
+                        sw.WriteLine(Item.SubItems(0).Text & "|") 'Writes it in the file
                     Next
                     sw.Close()
                     ' For example, "New Names  14" when 14 names remain.
@@ -75,15 +71,10 @@ Partial Public Class Form1
                     ' The Called list, saved in the same one-name-per-line, "|"-terminated form.
                     Dim sw As StreamWriter = File.CreateText("Called.rbu")
 
-                    Dim cc As String = ""
-                    Dim dd As String = ""
-
                     For j As Integer = 0 To ListView2.Items.Count - 1
                         Dim Item As ListViewItem
                         Item = ListView2.Items(j)
-                        cc = Item.SubItems(0).Text & "|"
-                        dd = cc
-                        sw.WriteLine(dd) 'Writes it in the file
+                        sw.WriteLine(Item.SubItems(0).Text & "|") 'Writes it in the file
                     Next
                     sw.Close()
                     ListView2.Columns(0).Text = ("Called  ") & ListView2.Items.Count()
@@ -149,15 +140,11 @@ Partial Public Class Form1
                 'Backup system starts Here
                 Try 'Read each Item from ListView box and save it in a text file incase of a crash
                     Dim sw As StreamWriter = File.CreateText("New Names.rbu")
-                    Dim aa As String = ""
-                    Dim bb As String = ""
 
                     For i As Integer = 0 To ListView1.Items.Count - 1
                         Dim Item As ListViewItem
                         Item = ListView1.Items(i)
-                        aa = Item.SubItems(0).Text & "|"
-                        bb = aa
-                        sw.WriteLine(bb) 'Writes it in the file
+                        sw.WriteLine(Item.SubItems(0).Text & "|") 'Writes it in the file
                     Next
                     sw.Close()
                     ListView1.Columns(0).Text = ("New Names  ") & ListView1.Items.Count()
@@ -167,15 +154,10 @@ Partial Public Class Form1
                 Try 'Read each Item from ListView box and save it in a text file incase of a crash
                     Dim sw As StreamWriter = File.CreateText("Called.rbu")
 
-                    Dim cc As String = ""
-                    Dim dd As String = ""
-
                     For j As Integer = 0 To ListView2.Items.Count - 1
                         Dim Item As ListViewItem
                         Item = ListView2.Items(j)
-                        cc = Item.SubItems(0).Text & "|"
-                        dd = cc
-                        sw.WriteLine(dd) 'Writes it in the file
+                        sw.WriteLine(Item.SubItems(0).Text & "|") 'Writes it in the file
                     Next
                     sw.Close()
                     ListView2.Columns(0).Text = ("Called  ") & ListView2.Items.Count()

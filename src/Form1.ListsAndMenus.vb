@@ -35,13 +35,9 @@ Partial Public Class Form1
             ' The whole file is rewritten from the list, one "name|" per line, which is the format
             ' recovery reads back.
             Dim myWriter As StreamWriter = File.CreateText("New Names.rbu")
-            Dim strLine As String = ""
-            Dim strWrite As String = ""
             For i = 0 To (ListView1.Items.Count - 1)
                 Dim lvi As ListViewItem = ListView1.Items(i)
-                strLine = lvi.SubItems(0).Text + "|"
-                strWrite = strLine
-                myWriter.WriteLine(strWrite)
+                myWriter.WriteLine(lvi.SubItems(0).Text + "|")
             Next
             myWriter.Close()
             ListView1.Columns(0).Text = "New Names  " & ListView1.Items.Count
@@ -98,13 +94,9 @@ Partial Public Class Form1
         Try
             ' Both files are rewritten because a move changes both lists.
             Dim myWriter As StreamWriter = File.CreateText("Called.rbu")
-            Dim strLine As String = ""
-            Dim strWrite As String = ""
             For i = 0 To (ListView2.Items.Count - 1)
                 Dim lvi As ListViewItem = ListView2.Items(i)
-                strLine = lvi.SubItems(0).Text + "|"
-                strWrite = strLine
-                myWriter.WriteLine(strWrite)
+                myWriter.WriteLine(lvi.SubItems(0).Text + "|")
             Next
             myWriter.Close()
         Catch ex As Exception
@@ -115,13 +107,9 @@ Partial Public Class Form1
 
         Try
             Dim myWriter As StreamWriter = File.CreateText("Winners.rbu")
-            Dim strLine As String = ""
-            Dim strWrite As String = ""
             For i = 0 To (ListView3.Items.Count - 1)
                 Dim lvi As ListViewItem = ListView3.Items(i)
-                strLine = lvi.SubItems(0).Text + "|"
-                strWrite = strLine
-                myWriter.WriteLine(strWrite)
+                myWriter.WriteLine(lvi.SubItems(0).Text + "|")
             Next
             myWriter.Close()
         Catch ex As Exception
@@ -151,15 +139,13 @@ Partial Public Class Form1
             ' directory.
             Dim myReader = New StreamReader("New Names.rbu")
             Dim strLine = ""
-            Dim strRead = ""
             Do While myReader.Peek() <> -1
                 strLine = myReader.ReadLine()
-                strRead = strLine
                 Dim lvi As New ListViewItem()
                 ' Each line is saved as "name|". Only the text before the first "|" is kept, so a
                 ' name containing "|" is cut short, and an empty line adds an empty item.
-                Dim spl As String() = (strRead.Split("|"c))
-                lvi.Text = spl(0).ToString
+                Dim spl As String() = strLine.Split("|"c)
+                lvi.Text = spl(0)
                 ListView1.Items.Add(lvi)
             Loop
             myReader.Close()
@@ -171,13 +157,11 @@ Partial Public Class Form1
         Try
             Dim myReader = New StreamReader("Called.rbu")
             Dim strLine = ""
-            Dim strRead = ""
             Do While myReader.Peek() <> -1
                 strLine = myReader.ReadLine()
-                strRead = strLine
                 Dim lvi As New ListViewItem()
-                Dim spl As String() = (strRead.Split("|"c))
-                lvi.Text = spl(0).ToString
+                Dim spl As String() = strLine.Split("|"c)
+                lvi.Text = spl(0)
                 ListView2.Items.Add(lvi)
             Loop
             myReader.Close()
@@ -189,13 +173,11 @@ Partial Public Class Form1
         Try
             Dim myReader = New StreamReader("Winners.rbu")
             Dim strLine = ""
-            Dim strRead = ""
             Do While myReader.Peek() <> -1
                 strLine = myReader.ReadLine()
-                strRead = strLine
                 Dim lvi As New ListViewItem()
-                Dim spl As String() = (strRead.Split("|"c))
-                lvi.Text = spl(0).ToString
+                Dim spl As String() = strLine.Split("|"c)
+                lvi.Text = spl(0)
                 ListView3.Items.Add(lvi)
             Loop
             myReader.Close()
@@ -342,13 +324,11 @@ Partial Public Class Form1
             'Read Players from Winners.rbu and speak them
             Dim myReader = New StreamReader("Winners.rbu")
             Dim strLine = ""
-            Dim strRead = ""
             Do While myReader.Peek() <> -1
                 strLine = myReader.ReadLine()
-                strRead = strLine
-                Dim spl As String() = (strRead.Split("|"c))
-                Dim lvi As String = spl(0).ToString
-                DapiSpeak(lvi, 5000)
+                Dim spl As String() = strLine.Split("|"c)
+                Dim name As String = spl(0)
+                DapiSpeak(name, 5000)
                 Delay(TalkDelay)
             Loop
             myReader.Close()
@@ -441,13 +421,9 @@ Partial Public Class Form1
         Try
             ' This rewrites the file even when nothing was deleted.
             Dim myWriter As StreamWriter = File.CreateText("Called.rbu")
-            Dim strLine As String = ""
-            Dim strWrite As String = ""
             For i = 0 To (ListView2.Items.Count - 1)
                 Dim lvi As ListViewItem = ListView2.Items(i)
-                strLine = lvi.SubItems(0).Text + "|"
-                strWrite = strLine
-                myWriter.WriteLine(strWrite)
+                myWriter.WriteLine(lvi.SubItems(0).Text + "|")
             Next
             myWriter.Close()
         Catch ex As Exception
@@ -490,13 +466,9 @@ Partial Public Class Form1
         'Save to New Names.rbu
         Try
             Dim myWriter As StreamWriter = File.CreateText("New Names.rbu")
-            Dim strLine As String = ""
-            Dim strWrite As String = ""
             For i = 0 To (ListView1.Items.Count - 1)
                 Dim lvi As ListViewItem = ListView1.Items(i)
-                strLine = lvi.SubItems(0).Text + "|"
-                strWrite = strLine
-                myWriter.WriteLine(strWrite)
+                myWriter.WriteLine(lvi.SubItems(0).Text + "|")
             Next
             myWriter.Close()
         Catch ex As Exception
@@ -507,13 +479,9 @@ Partial Public Class Form1
         'Save to Called.rbu
         Try
             Dim myWriter As StreamWriter = File.CreateText("Called.rbu")
-            Dim strLine As String = ""
-            Dim strWrite As String = ""
             For i = 0 To (ListView2.Items.Count - 1)
                 Dim lvi As ListViewItem = ListView2.Items(i)
-                strLine = lvi.SubItems(0).Text + "|"
-                strWrite = strLine
-                myWriter.WriteLine(strWrite)
+                myWriter.WriteLine(lvi.SubItems(0).Text + "|")
             Next
             myWriter.Close()
         Catch ex As Exception
@@ -550,13 +518,11 @@ Partial Public Class Form1
             'Read Players from Called.rbu and speak them
             Dim myReader = New StreamReader("Called.rbu")
             Dim strLine = ""
-            Dim strRead = ""
             Do While myReader.Peek() <> -1
                 strLine = myReader.ReadLine()
-                strRead = strLine
-                Dim spl As String() = (strRead.Split("|"c))
-                Dim lvi As String = spl(0).ToString
-                DapiSpeak(lvi, 5000)
+                Dim spl As String() = strLine.Split("|"c)
+                Dim name As String = spl(0)
+                DapiSpeak(name, 5000)
                 Delay(TalkDelay)
             Loop
             myReader.Close()
@@ -598,13 +564,9 @@ Partial Public Class Form1
         ' This rewrites the file even when nothing was deleted.
         Try
             Dim myWriter As StreamWriter = File.CreateText("Winners.rbu")
-            Dim strLine As String = ""
-            Dim strWrite As String = ""
             For i = 0 To (ListView3.Items.Count - 1)
                 Dim lvi As ListViewItem = ListView3.Items(i)
-                strLine = lvi.SubItems(0).Text + "|"
-                strWrite = strLine
-                myWriter.WriteLine(strWrite)
+                myWriter.WriteLine(lvi.SubItems(0).Text + "|")
             Next
             myWriter.Close()
         Catch ex As Exception

@@ -49,17 +49,12 @@ Partial Public Class Form1
 
             str2 = System.IO.File.CreateText("New Names.rbu")
 
-            Dim MyString2 As String = ""
-            Dim MyString3 As String = ""
             Dim i2 As Integer
 
             For i2 = 0 To ListView1.Items.Count - 1
                 Dim myitem2 As ListViewItem
                 myitem2 = ListView1.Items.Item(i2)
-                MyString2 = myitem2.SubItems(0).Text & "|"
-
-                MyString3 = MyString2
-                str2.WriteLine(MyString3)
+                str2.WriteLine(myitem2.SubItems(0).Text & "|")
             Next i2
 
             str2.Close()
@@ -75,17 +70,12 @@ Partial Public Class Form1
 
             str4 = System.IO.File.CreateText("Winners.rbu")
 
-            Dim MyString4 As String = ""
-            Dim MyString5 As String = ""
             Dim i4 As Integer
 
             For i4 = 0 To ListView3.Items.Count - 1
                 Dim myitem4 As ListViewItem
                 myitem4 = ListView3.Items.Item(i4)
-                MyString4 = myitem4.SubItems(0).Text & "|"
-
-                MyString5 = MyString4
-                str4.WriteLine(MyString5)
+                str4.WriteLine(myitem4.SubItems(0).Text & "|")
             Next i4
 
             str4.Close()
@@ -132,17 +122,12 @@ Partial Public Class Form1
 
                     str = System.IO.File.CreateText("New Names.rbu")
 
-                    Dim MyString As String = ""
-                    Dim MyString2 As String = ""
                     Dim i As Integer
 
                     For i = 0 To ListView1.Items.Count - 1
                         Dim myitem2 As ListViewItem
                         myitem2 = ListView1.Items.Item(i)
-                        MyString = myitem2.SubItems(0).Text & "|"
-
-                        MyString2 = MyString
-                        str.WriteLine(MyString2)
+                        str.WriteLine(myitem2.SubItems(0).Text & "|")
                     Next i
 
                     str.Close()
@@ -158,17 +143,12 @@ Partial Public Class Form1
                     ' lines.
                     str3 = System.IO.File.CreateText("Winners.rbu")
 
-                    Dim MyString3 As String = ""
-                    Dim MyString4 As String = ""
                     Dim i3 As Integer
 
                     For i3 = 0 To ListView3.Items.Count - 1
                         Dim myitem3 As ListViewItem
                         myitem3 = ListView3.Items.Item(i3)
-                        MyString3 = myitem3.SubItems(0).Text & "|"
-
-                        MyString4 = MyString3
-                        str3.WriteLine(MyString4)
+                        str3.WriteLine(myitem3.SubItems(0).Text & "|")
                     Next i3
 
                     str3.Close()
@@ -226,17 +206,12 @@ Partial Public Class Form1
 
             str2 = System.IO.File.CreateText("New Names.rbu")
 
-            Dim MyString2 As String = ""
-            Dim MyString3 As String = ""
             Dim i2 As Integer
 
             For i2 = 0 To ListView1.Items.Count - 1
                 Dim myitem2 As ListViewItem
                 myitem2 = ListView1.Items.Item(i2)
-                MyString2 = myitem2.SubItems(0).Text & "|"
-
-                MyString3 = MyString2
-                str2.WriteLine(MyString3)
+                str2.WriteLine(myitem2.SubItems(0).Text & "|")
             Next i2
 
             str2.Close()
@@ -251,17 +226,12 @@ Partial Public Class Form1
 
             str4 = System.IO.File.CreateText("Called.rbu")
 
-            Dim MyString4 As String = ""
-            Dim MyString5 As String = ""
             Dim i4 As Integer
 
             For i4 = 0 To ListView2.Items.Count - 1
                 Dim myitem4 As ListViewItem
                 myitem4 = ListView2.Items.Item(i4)
-                MyString4 = myitem4.SubItems(0).Text & "|"
-
-                MyString5 = MyString4
-                str4.WriteLine(MyString5)
+                str4.WriteLine(myitem4.SubItems(0).Text & "|")
             Next i4
 
             str4.Close()
@@ -316,17 +286,12 @@ Partial Public Class Form1
 
             str2 = System.IO.File.CreateText("Called.rbu")
 
-            Dim MyString2 As String = ""
-            Dim MyString3 As String = ""
             Dim i2 As Integer
 
             For i2 = 0 To ListView2.Items.Count - 1
                 Dim myitem2 As ListViewItem
                 myitem2 = ListView2.Items.Item(i2)
-                MyString2 = myitem2.SubItems(0).Text & "|"
-
-                MyString3 = MyString2
-                str2.WriteLine(MyString3)
+                str2.WriteLine(myitem2.SubItems(0).Text & "|")
             Next i2
 
             str2.Close()
@@ -341,17 +306,12 @@ Partial Public Class Form1
 
             str4 = System.IO.File.CreateText("Winners.rbu")
 
-            Dim MyString4 As String = ""
-            Dim MyString5 As String = ""
             Dim i4 As Integer
 
             For i4 = 0 To ListView3.Items.Count - 1
                 Dim myitem4 As ListViewItem
                 myitem4 = ListView3.Items.Item(i4)
-                MyString4 = myitem4.SubItems(0).Text & "|"
-
-                MyString5 = MyString4
-                str4.WriteLine(MyString5)
+                str4.WriteLine(myitem4.SubItems(0).Text & "|")
             Next i4
 
             str4.Close()
@@ -413,17 +373,12 @@ Partial Public Class Form1
 
                 str = System.IO.File.CreateText("New Names.rbu")
 
-                Dim MyString As String = ""
-                Dim MyString2 As String = ""
                 Dim i As Integer
 
                 For i = 0 To ListView1.Items.Count - 1
                     Dim myitem As ListViewItem
                     myitem = ListView1.Items.Item(i)
-                    MyString = myitem.SubItems(0).Text & "|"
-
-                    MyString2 = MyString
-                    str.WriteLine(MyString2)
+                    str.WriteLine(myitem.SubItems(0).Text & "|")
                 Next i
 
                 str.Close()
@@ -442,17 +397,12 @@ Partial Public Class Form1
 
                 str3 = System.IO.File.CreateText("Called.rbu")
 
-                Dim MyString3 As String = ""
-                Dim MyString4 As String = ""
                 Dim i3 As Integer
 
                 For i3 = 0 To ListView2.Items.Count - 1
                     Dim myitem3 As ListViewItem
                     myitem3 = ListView2.Items.Item(i3)
-                    MyString3 = myitem3.SubItems(0).Text & "|"
-
-                    MyString4 = MyString3
-                    str3.WriteLine(MyString4)
+                    str3.WriteLine(myitem3.SubItems(0).Text & "|")
                 Next i3
 
                 str3.Close()
@@ -517,17 +467,12 @@ Partial Public Class Form1
                 ' Rewritten after all three picks, so the file and the header change together.
                 str = System.IO.File.CreateText("New Names.rbu")
 
-                Dim MyString As String = ""
-                Dim MyString2 As String = ""
                 Dim i As Integer
 
                 For i = 0 To ListView1.Items.Count - 1
                     Dim myitem As ListViewItem
                     myitem = ListView1.Items.Item(i)
-                    MyString = myitem.SubItems(0).Text & "|"
-
-                    MyString2 = MyString
-                    str.WriteLine(MyString2)
+                    str.WriteLine(myitem.SubItems(0).Text & "|")
                 Next i
 
                 str.Close()
@@ -544,17 +489,12 @@ Partial Public Class Form1
 
                 str3 = System.IO.File.CreateText("Called.rbu")
 
-                Dim MyString3 As String = ""
-                Dim MyString4 As String = ""
                 Dim i3 As Integer
 
                 For i3 = 0 To ListView2.Items.Count - 1
                     Dim myitem3 As ListViewItem
                     myitem3 = ListView2.Items.Item(i3)
-                    MyString3 = myitem3.SubItems(0).Text & "|"
-
-                    MyString4 = MyString3
-                    str3.WriteLine(MyString4)
+                    str3.WriteLine(myitem3.SubItems(0).Text & "|")
                 Next i3
 
                 str3.Close()
@@ -615,17 +555,12 @@ Partial Public Class Form1
                 ' Rewritten once after all four picks rather than after each name.
                 str = System.IO.File.CreateText("New Names.rbu")
 
-                Dim MyString As String = ""
-                Dim MyString2 As String = ""
                 Dim i As Integer
 
                 For i = 0 To ListView1.Items.Count - 1
                     Dim myitem As ListViewItem
                     myitem = ListView1.Items.Item(i)
-                    MyString = myitem.SubItems(0).Text & "|"
-
-                    MyString2 = MyString
-                    str.WriteLine(MyString2)
+                    str.WriteLine(myitem.SubItems(0).Text & "|")
                 Next i
 
                 str.Close()
@@ -642,17 +577,12 @@ Partial Public Class Form1
 
                 str3 = System.IO.File.CreateText("Called.rbu")
 
-                Dim MyString3 As String = ""
-                Dim MyString4 As String = ""
                 Dim i3 As Integer
 
                 For i3 = 0 To ListView2.Items.Count - 1
                     Dim myitem3 As ListViewItem
                     myitem3 = ListView2.Items.Item(i3)
-                    MyString3 = myitem3.SubItems(0).Text & "|"
-
-                    MyString4 = MyString3
-                    str3.WriteLine(MyString4)
+                    str3.WriteLine(myitem3.SubItems(0).Text & "|")
                 Next i3
 
                 str3.Close()
@@ -713,17 +643,12 @@ Partial Public Class Form1
                 ' Rewritten once after all five picks rather than after each name.
                 str = System.IO.File.CreateText("New Names.rbu")
 
-                Dim MyString As String = ""
-                Dim MyString2 As String = ""
                 Dim i As Integer
 
                 For i = 0 To ListView1.Items.Count - 1
                     Dim myitem As ListViewItem
                     myitem = ListView1.Items.Item(i)
-                    MyString = myitem.SubItems(0).Text & "|"
-
-                    MyString2 = MyString
-                    str.WriteLine(MyString2)
+                    str.WriteLine(myitem.SubItems(0).Text & "|")
                 Next i
 
                 str.Close()
@@ -740,17 +665,12 @@ Partial Public Class Form1
 
                 str3 = System.IO.File.CreateText("Called.rbu")
 
-                Dim MyString3 As String = ""
-                Dim MyString4 As String = ""
                 Dim i3 As Integer
 
                 For i3 = 0 To ListView2.Items.Count - 1
                     Dim myitem3 As ListViewItem
                     myitem3 = ListView2.Items.Item(i3)
-                    MyString3 = myitem3.SubItems(0).Text & "|"
-
-                    MyString4 = MyString3
-                    str3.WriteLine(MyString4)
+                    str3.WriteLine(myitem3.SubItems(0).Text & "|")
                 Next i3
 
                 str3.Close()

@@ -349,15 +349,11 @@ Partial Public Class Form1
             ' CreateText truncates the file, so it is rewritten from the whole list each time and
             ' mirrors ListView1 after every registration pass.
             Dim sr1 As StreamWriter = File.CreateText("New Names.rbu")
-            Dim st1 As String = ""
-            Dim str As String = ""
             Dim Item As ListViewItem
             For Each Item In ListView1.Items
                 ' Each line holds one name followed by "|", e.g. "Bob|". List Players splits on
                 ' "|" and takes the first part, so this format must be kept on both sides.
-                st1 = Item.SubItems(0).Text & "|"
-                str = st1
-                sr1.WriteLine(str)
+                sr1.WriteLine(Item.SubItems(0).Text & "|")
             Next
             sr1.Close()
         Catch ex As Exception
@@ -390,14 +386,12 @@ Partial Public Class Form1
                 ' Read from the file
                 Dim objReader As New System.IO.StreamReader("New Names.rbu")
                 Dim mystr As String = ""
-                Dim mystr1 As String = ""
                 Do While objReader.Peek() <> -1
                     mystr = objReader.ReadLine()
-                    mystr1 = mystr
                     ' "Bob|" splits into "Bob" and an empty string; only the name is spoken.
-                    Dim array() As String = mystr1.Split("|")
-                    Dim number As String = array(0).ToString()
-                    DapiSpeak(number, 5000)
+                    Dim array() As String = mystr.Split("|")
+                    Dim name As String = array(0)
+                    DapiSpeak(name, 5000)
 
                     Delay(TalkDelay)
                 Loop
@@ -731,13 +725,9 @@ Partial Public Class Form1
             Try
                 ' -------------------------------- WRITE FILERS --------------------------------'
                 Dim sr1 As StreamWriter = File.CreateText("New Names.rbu")
-                Dim st1 As String = ""
-                Dim str As String = ""
                 Dim Item As ListViewItem
                 For Each Item In ListView1.Items
-                    st1 = Item.SubItems(0).Text & "|"
-                    str = st1
-                    sr1.WriteLine(str)
+                    sr1.WriteLine(Item.SubItems(0).Text & "|")
                 Next
                 sr1.Close()
                 ListView1.Columns(0).Text = "New Names  " & ListView1.Items.Count
@@ -749,13 +739,9 @@ Partial Public Class Form1
             Try
                 ' -------------------------------- WRITE FILERS --------------------------------'
                 Dim sr1 As StreamWriter = File.CreateText("Called.rbu")
-                Dim st1 As String = ""
-                Dim str As String = ""
                 Dim Item As ListViewItem
                 For Each Item In ListView2.Items
-                    st1 = Item.SubItems(0).Text & "|"
-                    str = st1
-                    sr1.WriteLine(str)
+                    sr1.WriteLine(Item.SubItems(0).Text & "|")
                 Next
                 sr1.Close()
                 ListView2.Columns(0).Text = "Called  " & ListView2.Items.Count
