@@ -22,9 +22,9 @@ Partial Public Class Form1
     Private Sub Call6NamesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Call6NamesToolStripMenuItem.Click 'Calls 6 random names
         If ListView1.Items.Count = 0 Then 'Check to see if there are names in the ListView1 box
 
-            Dim P1 As String = ("No names in the list to call!")
-            Dim P2 As String = ("Names not found!")
-            Dim dlgresult As DialogResult = MessageBox.Show(P1, P2, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Dim message As String = "No names in the list to call!"
+            Dim title As String = "Names not found!"
+            Dim dlgresult As DialogResult = MessageBox.Show(message, title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
         Else
 
@@ -35,18 +35,18 @@ Partial Public Class Form1
                 For count = 0 To 5
                     TalkDelay = My.Settings.TalkDelay 'Read the current state (delay) of TalkDelay from Properties
                     ESPDelay = My.Settings.ESPDelay 'Read the current state (delay) of ESPDelay from Properties
-                    Dim tote As Integer = ListView1.Items.Count 'Get Current count and store it in tote variable
+                    Dim nOfEntries As Integer = ListView1.Items.Count 'Get Current count and store it in nOfEntries variable
                     Dim rnd As New Random
-                    Dim musictype As Integer
+                    Dim randomNumber As Integer
                     ' The upper bound of Next is exclusive, so the index stays inside the list.
-                    ' With tote = 10 it gives 0 to 9.
-                    musictype = rnd.Next(0, tote) 'Generate a random number, minimum is 0 and maximum is whatever tote is
-                    Dim strBox1 As String = ListView1.Items(musictype).Text 'Store the List box 1 Item in strBox1 variable
-                    ListView2.Items.Add(strBox1) 'Add the item to the List box 2
-                    ListView1.Items.RemoveAt(musictype) 'After adding the item in Listbox 2, Remove that added Item from List box 1
-                    DapiSpeak("" & strBox1 & ", you have been called!", 5000) 'Call out name
+                    ' With nOfEntries = 10 it gives 0 to 9.
+                    randomNumber = rnd.Next(0, nOfEntries) 'Generate a random number, minimum is 0 and maximum is whatever nOfEntries is
+                    Dim talkName As String = ListView1.Items(randomNumber).Text 'Store the List box 1 Item in talkName variable
+                    ListView2.Items.Add(talkName) 'Add the item to the List box 2
+                    ListView1.Items.RemoveAt(randomNumber) 'After adding the item in Listbox 2, Remove that added Item from List box 1
+                    DapiSpeak(talkName & ", you have been called!", 5000) 'Call out name
                     Delay(TalkDelay)
-                    DapiESP(strBox1, "You have been called! ³", 5000)  'Call out name
+                    DapiESP(talkName, "You have been called! ³", 5000)  'Call out name
                     Delay(TalkDelay)
                 Next count
                 'End calling names
@@ -63,7 +63,7 @@ Partial Public Class Form1
                     Next
                     sw.Close()
                     ' For example, "New Names  14" when 14 names remain.
-                    ListView1.Columns(0).Text = ("New Names  ") & ListView1.Items.Count()
+                    ListView1.Columns(0).Text = "New Names  " & ListView1.Items.Count()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
                 End Try
@@ -77,15 +77,15 @@ Partial Public Class Form1
                         sw.WriteLine(Item.SubItems(0).Text & "|") 'Writes it in the file
                     Next
                     sw.Close()
-                    ListView2.Columns(0).Text = ("Called  ") & ListView2.Items.Count()
+                    ListView2.Columns(0).Text = "Called  " & ListView2.Items.Count()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
                 End Try
                 'Backup system ENDS Here
             Else
-                Dim PP1 As String = ("Not enough names in the list to call!")
-                Dim PP2 As String = ("Not Enough Names!")
-                Dim dlgresult As DialogResult = MessageBox.Show(PP1, PP2, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Dim message As String = "Not enough names in the list to call!"
+                Dim title As String = "Not Enough Names!"
+                Dim dlgresult As DialogResult = MessageBox.Show(message, title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
 
         End If
@@ -94,9 +94,9 @@ Partial Public Class Form1
     Private Sub CallFinalResetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CallFinalResetToolStripMenuItem.Click
         If ListView1.Items.Count = 0 Then 'Check to see if there are names in the ListView1 box
 
-            Dim P1 As String = ("No names in the list to call!")
-            Dim P2 As String = ("Names not found!")
-            Dim dlgresult As DialogResult = MessageBox.Show(P1, P2, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Dim message As String = "No names in the list to call!"
+            Dim title As String = "Names not found!"
+            Dim dlgresult As DialogResult = MessageBox.Show(message, title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
         Else
             If ListView1.Items.Count >= 1 Then 'Check to see if there is at least one name in the ListView1 box
@@ -112,16 +112,16 @@ Partial Public Class Form1
                 For count = 0 To ListView1.Items.Count - 1
                     TalkDelay = My.Settings.TalkDelay 'Read the current state (delay) of TalkDelay from Properties
                     ESPDelay = My.Settings.ESPDelay 'Read the current state (delay) of ESPDelay from Properties
-                    Dim tote As Integer = ListView1.Items.Count 'Get Current count and store it in tote variable
+                    Dim nOfEntries As Integer = ListView1.Items.Count 'Get Current count and store it in nOfEntries variable
                     Dim rnd As New Random
-                    Dim musictype As Integer
-                    musictype = rnd.Next(0, tote) 'Generate a random number, minimum is 0 and maximum is whatever tote is
-                    Dim strBox1 As String = ListView1.Items(musictype).Text 'Store the List box 1 Item in strBox1 variable
-                    ListView4.Items.Add(strBox1) 'Add the item to the List box 4
-                    ListView1.Items.RemoveAt(musictype) 'After adding the item in Listbox 4, Remove that added Item from List box 1
-                    DapiSpeak("" & strBox1 & ", you have been called!", 5000) 'Call out name
+                    Dim randomNumber As Integer
+                    randomNumber = rnd.Next(0, nOfEntries) 'Generate a random number, minimum is 0 and maximum is whatever nOfEntries is
+                    Dim talkName As String = ListView1.Items(randomNumber).Text 'Store the List box 1 Item in talkName variable
+                    ListView4.Items.Add(talkName) 'Add the item to the List box 4
+                    ListView1.Items.RemoveAt(randomNumber) 'After adding the item in Listbox 4, Remove that added Item from List box 1
+                    DapiSpeak(talkName & ", you have been called!", 5000) 'Call out name
                     Delay(TalkDelay)
-                    DapiESP(strBox1, "You have been called! ³", 5000)  'Call out name
+                    DapiESP(talkName, "You have been called! ³", 5000)  'Call out name
                     Delay(TalkDelay)
                 Next
                 'All items from Called get placed in Not Called Big list below
@@ -135,8 +135,8 @@ Partial Public Class Form1
                 Next Item
                 ListView4.Items.Clear() 'Clear the temporary list
                 'End calling names
-                ListView1.Columns(0).Text = ("New Names  ") & ListView1.Items.Count()
-                ListView2.Columns(0).Text = ("Called  ") & ListView2.Items.Count()
+                ListView1.Columns(0).Text = "New Names  " & ListView1.Items.Count()
+                ListView2.Columns(0).Text = "Called  " & ListView2.Items.Count()
                 'Backup system starts Here
                 Try 'Read each Item from ListView box and save it in a text file incase of a crash
                     Dim sw As StreamWriter = File.CreateText("New Names.rbu")
@@ -147,7 +147,7 @@ Partial Public Class Form1
                         sw.WriteLine(Item.SubItems(0).Text & "|") 'Writes it in the file
                     Next
                     sw.Close()
-                    ListView1.Columns(0).Text = ("New Names  ") & ListView1.Items.Count()
+                    ListView1.Columns(0).Text = "New Names  " & ListView1.Items.Count()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
                 End Try
@@ -160,7 +160,7 @@ Partial Public Class Form1
                         sw.WriteLine(Item.SubItems(0).Text & "|") 'Writes it in the file
                     Next
                     sw.Close()
-                    ListView2.Columns(0).Text = ("Called  ") & ListView2.Items.Count()
+                    ListView2.Columns(0).Text = "Called  " & ListView2.Items.Count()
                     ' Inside the Try, so the announcement is skipped if writing Called.rbu fails.
                     DapiSpeak("The Called list has been reset.", 5000) 'Reads out Call names have been reset.
                 Catch ex As Exception
@@ -183,9 +183,9 @@ Partial Public Class Form1
         ' coloured.
         If pnlButtons.TabIndex = 100 Then
             'Checks to see if you have selected a prize in the module and if not, flags forcing you to select one
-            Dim P1 As String = ("Please select your Boxes!")
-            Dim P2 As String = ("Select Boxes!")
-            Dim dlgresult As DialogResult = MessageBox.Show(P1, P2, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Dim message As String = "Please select your Boxes!"
+            Dim title As String = "Select Boxes!"
+            Dim dlgresult As DialogResult = MessageBox.Show(message, title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Else 'Prize Selected
             btnStartBoxCaller.Enabled = False 'Disables Packing Button after starting the caller
             DapiSpeak("** Box Caller v1.05 by TalleTix **", 5000) 'Reads out Box Caller v1.05 by TalleTix
@@ -197,9 +197,9 @@ Partial Public Class Form1
             btnReset.Enabled = False 'Disables the Reset button for the caller
             btnStartGame.Select()            'Focuses off of caller boxes removing the red dotted outline
             Dim counter As String = ""
-            Dim countdown2 As Integer = -1
+            Dim prizeIndex As Integer = -1
             ' Walks the panel from its last control to its first. DirectCast requires every
-            ' control in pnlButtons to be a Button. countdown2 numbers the coloured boxes in this
+            ' control in pnlButtons to be a Button. prizeIndex numbers the coloured boxes in this
             ' walk order, so the first coloured box reached gets 0.
             For control As Integer = pnlButtons.Controls.Count - 1 To 0 Step -1
                 Dim btn As Button = DirectCast(pnlButtons.Controls.Item(control), Button)
@@ -209,10 +209,10 @@ Partial Public Class Form1
                 Else
                     'If they are of a different color the following is done
                     counter &= btn.Text & ", "
-                    countdown2 += 1
+                    prizeIndex += 1
                     ' Stored as "name:index", for example "Red:0". The index picks the line of
                     ' RichTextBoxAddPrizes read at the in-order prize lookup.
-                    Recover.lstPrizeIndex.Add(btn.Text & ":" & countdown2) 'Adds names in Recover Variable
+                    Recover.lstPrizeIndex.Add(btn.Text & ":" & prizeIndex) 'Adds names in Recover Variable
                 End If
             Next control
             ' TrimEnd() removes the trailing space and TrimEnd(",") the comma. "Red, Blue, "
@@ -229,9 +229,9 @@ Partial Public Class Form1
     Private Sub btnRed_MouseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRed.MouseClick, btnBlue.MouseClick, btnWhite.MouseClick, btnGreen.MouseClick, btnYellow.MouseClick, btnPink.MouseClick, btnPurple.MouseClick, btnOrange.MouseClick, btnSilver.MouseClick, btnGold.MouseClick, btnBlack.MouseClick, btnBrown.MouseClick
         'Applies to all the buttons applying just the one sub to reduce code
         If btnCallBoxes.Enabled = True Then 'If Call boxes is enbaled the following message pops thus forcing you to choose boxes before packing the said boxes
-            Dim P1 As String = ("Please Call Boxes!")
-            Dim P2 As String = ("Call Boxes!")
-            Dim dlgresult As DialogResult = MessageBox.Show(P1, P2, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Dim message As String = "Please Call Boxes!"
+            Dim title As String = "Call Boxes!"
+            Dim dlgresult As DialogResult = MessageBox.Show(message, title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Else
             Dim btnSender As Button = CType(sender, Button) 'Read the button Sender
             Dim counter As Integer = 0
@@ -247,7 +247,7 @@ Partial Public Class Form1
             ' a prize; otherwise a click toggles the box colour during setup.
             If Recover.flagCaller = True Then 'when the flag is activated by pressing Call Boxes we will reach this part
                 'Reads the box of the prize the player chooses as the prizes get called out from the rich text box
-                Dim readNamePrize As String = ("")
+                Dim readNamePrize As String = ""
                 ' If neither prize flag is set, readNamePrize stays empty.
                 If Not Recover.addPrizeFlag Then 'If we select the add prizes randomly we follow 
                     If Recover.addPrizeRandomFlag Then
@@ -262,12 +262,12 @@ Partial Public Class Form1
                         Recover.previousPrize = readNamePrize
                     End If
                 Else
-                    For Each lines As String In Recover.lstPrizeIndex
+                    For Each entry As String In Recover.lstPrizeIndex
                         ' Matches by substring, so no box text may be contained in another; the
                         ' current twelve colour names are not. When several entries match, the
                         ' last one wins.
-                        If lines.Contains(btnSender.Text) Then
-                            Dim label() As String = lines.Split(":")
+                        If entry.Contains(btnSender.Text) Then
+                            Dim label() As String = entry.Split(":")
                             Dim indexNumber As Integer = CInt(label(1))
                             ' The prize box must hold at least index + 1 lines here, or
                             ' Lines(indexNumber) throws.
@@ -312,9 +312,9 @@ Partial Public Class Form1
                         btnSender.BackColor = SystemColors.Control
                     End If
                 Else
-                    Dim PP1 As String = ("All Boxes Have Been Added!")
-                    Dim PP2 As String = ("All Boxes Added!")
-                    Dim dlgresult As DialogResult = MessageBox.Show(PP1, PP2, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    Dim message As String = "All Boxes Have Been Added!"
+                    Dim title As String = "All Boxes Added!"
+                    Dim dlgresult As DialogResult = MessageBox.Show(message, title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End If
             End If
             pnlButtons.TabIndex = 101
@@ -348,13 +348,13 @@ Partial Public Class Form1
             DapiSpeak("Please Choose from the Following Colored Boxes... ", 5000) 'reads out the following
             ' TalkDelay holds the value last read from settings and is 0 before any read.
             Delay(TalkDelay)
-            DapiSpeak("" & counter, 5000) 'and reads out any box that has not been selected as pre determined by the player
+            DapiSpeak(counter, 5000) 'and reads out any box that has not been selected as pre determined by the player
             Recover.flagCaller = True 'Raises the flag to start the caller portion of the box caller
         Else
             DapiSpeak("All Boxes Have Been Called.", 5000) 'reads out that all boxes have been called
-            Dim P1 As String = ("All Boxes Have Been Called!")
-            Dim P2 As String = ("All Boxes Called!")
-            Dim dlgresult As DialogResult = MessageBox.Show(P1, P2, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Dim message As String = "All Boxes Have Been Called!"
+            Dim title As String = "All Boxes Called!"
+            Dim dlgresult As DialogResult = MessageBox.Show(message, title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
     End Sub
 
@@ -376,8 +376,8 @@ Partial Public Class Form1
                 btnBlack.ForeColor = SystemColors.ControlDarkDark
             End If
             pnlButtons.ContextMenuStrip = Nothing
-            Dim P1 As String = "The " + Recover.previousButton.Text + " Box has been reset."
-            DapiSpeak(P1, 5000) 'reads out the box thas has been redone
+            Dim message As String = "The " + Recover.previousButton.Text + " Box has been reset."
+            DapiSpeak(message, 5000) 'reads out the box thas has been redone
             ' While Call Boxes is enabled, box clicks are refused until it is pressed again.
             btnCallBoxes.Enabled = True
             btnUndo.Enabled = False
@@ -400,8 +400,8 @@ Partial Public Class Form1
                 btnBlack.ForeColor = SystemColors.ControlDarkDark
             End If
             pnlButtons.ContextMenuStrip = Nothing
-            Dim P1 As String = "The " + Recover.previousButton.Text + " Box has been reset."
-            DapiSpeak(P1, 5000) 'reads out the box thas has been redone
+            Dim message As String = "The " + Recover.previousButton.Text + " Box has been reset."
+            DapiSpeak(message, 5000) 'reads out the box thas has been redone
             btnCallBoxes.Enabled = True
             btnUndo.Enabled = False
             Recover.flagCaller = True
@@ -529,9 +529,9 @@ Partial Public Class Form1
             btnAddPrizesInOrder.Enabled = False
             btnAddPrizesRandomly.Enabled = False
         Else
-            Dim P1 As String = ("You have reached the maximum 12 prizes!")
-            Dim P2 As String = ("Maximum 12 Prizes!")
-            Dim dlgresult As DialogResult = MessageBox.Show(P1, P2, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Dim message As String = "You have reached the maximum 12 prizes!"
+            Dim title As String = "Maximum 12 Prizes!"
+            Dim dlgresult As DialogResult = MessageBox.Show(message, title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
     End Sub
 
@@ -561,9 +561,9 @@ Partial Public Class Form1
             btnAddPrizesInOrder.Enabled = False
             btnAddPrizesRandomly.Enabled = False
         Else
-            Dim P1 As String = ("You have reached the maximum 12 prizes!")
-            Dim P2 As String = ("Maximum 12 Prizes!")
-            Dim dlgresult As DialogResult = MessageBox.Show(P1, P2, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Dim message As String = "You have reached the maximum 12 prizes!"
+            Dim title As String = "Maximum 12 Prizes!"
+            Dim dlgresult As DialogResult = MessageBox.Show(message, title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
     End Sub
     ''' <summary>
@@ -602,7 +602,7 @@ Partial Public Class Form1
         Next control
         'Trim last ,
         If Not Recover.previousButton Is Nothing Then
-            output = output.TrimEnd(",") & "#" & Recover.flagCaller & "#" & Recover.previousButton.Text.ToString() & "#" & Recover.previousPrize
+            output = output.TrimEnd(",") & "#" & Recover.flagCaller & "#" & Recover.previousButton.Text & "#" & Recover.previousPrize
         Else
             ' The empty field keeps the "##" so the record always has the same number of "#"
             ' fields.
