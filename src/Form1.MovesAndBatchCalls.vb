@@ -23,20 +23,19 @@ Partial Public Class Form1
             result2 = MessageBox.Show(message2, caption2, buttons2, MessageBoxIcon.Question)
 
             If result2 = System.Windows.Forms.DialogResult.Yes Then
-                Dim holder2 As Integer
-                Dim holder As String
+                Dim copyrow As Integer
+                Dim copyrowString As String
 
-                holder2 = myitem.Index
-                holder = ListView3.Items.Item(holder2).SubItems.Item(0).Text
+                copyrow = myitem.Index
+                copyrowString = ListView3.Items.Item(copyrow).SubItems.Item(0).Text
 
-                ListView1.Items.Add(holder)
-                ListView3.Items.RemoveAt(holder2)
+                ListView1.Items.Add(copyrowString)
+                ListView3.Items.RemoveAt(copyrow)
                 DapiSpeak(" " & myitem.Text & " has been moved to the New Names list.", 5000)
 
-                ' The header shows the live count. "New Names " & " " yields two spaces, so four
-                ' names read "New Names  4".
-                ListView1.Columns(0).Text = "New Names " & " " & ListView1.Items.Count()
-                ListView3.Columns(0).Text = "Winners " & " " & ListView3.Items.Count()
+                ' The header shows the live count, so four names read "New Names  4".
+                ListView1.Columns(0).Text = "New Names  " & ListView1.Items.Count()
+                ListView3.Columns(0).Text = "Winners  " & ListView3.Items.Count()
             End If
         Next
 
@@ -113,8 +112,8 @@ Partial Public Class Form1
 
                 ListView3.Items.Clear()
 
-                ListView1.Columns(0).Text = "New Names " & " " & ListView1.Items.Count()
-                ListView3.Columns(0).Text = "Winners " & " " & ListView3.Items.Count()
+                ListView1.Columns(0).Text = "New Names  " & ListView1.Items.Count()
+                ListView3.Columns(0).Text = "Winners  " & ListView3.Items.Count()
 
                 Try
 
@@ -184,18 +183,18 @@ Partial Public Class Form1
             result2 = MessageBox.Show(message2, caption2, buttons2, MessageBoxIcon.Question)
 
             If result2 = System.Windows.Forms.DialogResult.Yes Then
-                Dim holder2 As Integer
-                Dim holder As String
+                Dim copyrow As Integer
+                Dim copyrowString As String
 
-                holder2 = myitem.Index
-                holder = ListView2.Items.Item(holder2).SubItems.Item(0).Text
+                copyrow = myitem.Index
+                copyrowString = ListView2.Items.Item(copyrow).SubItems.Item(0).Text
 
-                ListView1.Items.Add(holder)
-                ListView2.Items.RemoveAt(holder2)
+                ListView1.Items.Add(copyrowString)
+                ListView2.Items.RemoveAt(copyrow)
                 DapiSpeak(" " & myitem.Text & " has been moved to the New Names list.", 5000)
 
-                ListView1.Columns(0).Text = "New Names " & " " & ListView1.Items.Count()
-                ListView2.Columns(0).Text = "Called " & " " & ListView2.Items.Count()
+                ListView1.Columns(0).Text = "New Names  " & ListView1.Items.Count()
+                ListView2.Columns(0).Text = "Called  " & ListView2.Items.Count()
             End If
         Next
 
@@ -263,18 +262,18 @@ Partial Public Class Form1
             result2 = MessageBox.Show(message2, caption2, buttons2, MessageBoxIcon.Question)
 
             If result2 = System.Windows.Forms.DialogResult.Yes Then
-                Dim holder2 As Integer
-                Dim holder As String
+                Dim copyrow As Integer
+                Dim copyrowString As String
 
-                holder2 = myitem.Index
-                holder = ListView3.Items.Item(holder2).SubItems.Item(0).Text
+                copyrow = myitem.Index
+                copyrowString = ListView3.Items.Item(copyrow).SubItems.Item(0).Text
 
-                ListView2.Items.Add(holder)
-                ListView3.Items.RemoveAt(holder2)
+                ListView2.Items.Add(copyrowString)
+                ListView3.Items.RemoveAt(copyrow)
                 DapiSpeak(" " & myitem.Text & " has been moved to the Called list.", 5000)
 
-                ListView2.Columns(0).Text = "Called " & " " & ListView2.Items.Count()
-                ListView3.Columns(0).Text = "Winners " & " " & ListView3.Items.Count()
+                ListView2.Columns(0).Text = "Called  " & ListView2.Items.Count()
+                ListView3.Columns(0).Text = "Winners  " & ListView3.Items.Count()
             End If
         Next
 
@@ -342,7 +341,7 @@ Partial Public Class Form1
                 Dim count As Integer = ListView1.Items.Count
                 Dim rand As New Random
                 Dim pick As Integer
-                Dim holder As String
+                Dim talkName As String
 
                 ' Random.Next excludes its upper bound, so pick runs from 0 to count - 1. Count is
                 ' read again on every pass because the list shrinks: with 5 names the first draw
@@ -351,15 +350,15 @@ Partial Public Class Form1
 
                 ' The text is read before RemoveAt because pick no longer points at this name once
                 ' its row is removed.
-                holder = ListView1.Items.Item(pick).Text
-                ListView2.Items.Add(holder)
+                talkName = ListView1.Items.Item(pick).Text
+                ListView2.Items.Add(talkName)
                 ListView1.Items.RemoveAt(pick)
-                DapiSpeak(" " & holder & ", you have been called!", 5000)
+                DapiSpeak(" " & talkName & ", you have been called!", 5000)
 
                 Delay(TalkDelay)
 
                 ' The called name is passed as the first argument, the one declared as Avatar.
-                DapiESP(holder, "You have been called! ³", 5000)
+                DapiESP(talkName, "You have been called! ³", 5000)
 
                 Delay(TalkDelay)
 
@@ -385,7 +384,7 @@ Partial Public Class Form1
 
                 ' The header is updated only after Close returns. If the write throws, the old
                 ' count stays on screen until the next save.
-                ListView1.Columns(0).Text = "New Names " & " " & ListView1.Items.Count()
+                ListView1.Columns(0).Text = "New Names  " & ListView1.Items.Count()
 
             Catch Ex As Exception
                 MessageBox.Show(Ex.Message)
@@ -409,7 +408,7 @@ Partial Public Class Form1
 
                 ' Same ordering as the New Names header: a failed write leaves the old Called
                 ' count showing.
-                ListView2.Columns(0).Text = "Called " & " " & ListView2.Items.Count()
+                ListView2.Columns(0).Text = "Called  " & ListView2.Items.Count()
 
             Catch Ex As Exception
                 MessageBox.Show(Ex.Message)
@@ -444,17 +443,17 @@ Partial Public Class Form1
                 Dim rand As New Random
                 Dim pick As Integer
 
-                Dim holder As String
+                Dim talkName As String
                 pick = rand.Next(0, count)
 
-                holder = ListView1.Items.Item(pick).Text
-                ListView2.Items.Add(holder)
+                talkName = ListView1.Items.Item(pick).Text
+                ListView2.Items.Add(talkName)
                 ListView1.Items.RemoveAt(pick)
-                DapiSpeak(" " & holder & ", you have been called!", 5000)
+                DapiSpeak(" " & talkName & ", you have been called!", 5000)
 
                 Delay(TalkDelay)
 
-                DapiESP(holder, "You have been called! ³", 5000)
+                DapiESP(talkName, "You have been called! ³", 5000)
 
                 Delay(TalkDelay)
 
@@ -477,7 +476,7 @@ Partial Public Class Form1
 
                 str.Close()
 
-                ListView1.Columns(0).Text = "New Names " & " " & ListView1.Items.Count()
+                ListView1.Columns(0).Text = "New Names  " & ListView1.Items.Count()
 
             Catch Ex As Exception
                 MessageBox.Show(Ex.Message)
@@ -499,7 +498,7 @@ Partial Public Class Form1
 
                 str3.Close()
 
-                ListView2.Columns(0).Text = "Called " & " " & ListView2.Items.Count()
+                ListView2.Columns(0).Text = "Called  " & ListView2.Items.Count()
 
             Catch Ex As Exception
                 MessageBox.Show(Ex.Message)
@@ -532,17 +531,17 @@ Partial Public Class Form1
                 Dim rand As New Random
                 Dim pick As Integer
 
-                Dim holder As String
+                Dim talkName As String
                 pick = rand.Next(0, count)
 
-                holder = ListView1.Items.Item(pick).Text
-                ListView2.Items.Add(holder)
+                talkName = ListView1.Items.Item(pick).Text
+                ListView2.Items.Add(talkName)
                 ListView1.Items.RemoveAt(pick)
-                DapiSpeak(" " & holder & ", you have been called!", 5000)
+                DapiSpeak(" " & talkName & ", you have been called!", 5000)
 
                 Delay(TalkDelay)
 
-                DapiESP(holder, "You have been called! ³", 5000)
+                DapiESP(talkName, "You have been called! ³", 5000)
 
                 Delay(TalkDelay)
 
@@ -565,7 +564,7 @@ Partial Public Class Form1
 
                 str.Close()
 
-                ListView1.Columns(0).Text = "New Names " & " " & ListView1.Items.Count()
+                ListView1.Columns(0).Text = "New Names  " & ListView1.Items.Count()
 
             Catch Ex As Exception
                 MessageBox.Show(Ex.Message)
@@ -587,7 +586,7 @@ Partial Public Class Form1
 
                 str3.Close()
 
-                ListView2.Columns(0).Text = "Called " & " " & ListView2.Items.Count()
+                ListView2.Columns(0).Text = "Called  " & ListView2.Items.Count()
 
             Catch Ex As Exception
                 MessageBox.Show(Ex.Message)
@@ -620,17 +619,17 @@ Partial Public Class Form1
                 Dim rand As New Random
                 Dim pick As Integer
 
-                Dim holder As String
+                Dim talkName As String
                 pick = rand.Next(0, count)
 
-                holder = ListView1.Items.Item(pick).Text
-                ListView2.Items.Add(holder)
+                talkName = ListView1.Items.Item(pick).Text
+                ListView2.Items.Add(talkName)
                 ListView1.Items.RemoveAt(pick)
-                DapiSpeak(" " & holder & ", you have been called!", 5000)
+                DapiSpeak(" " & talkName & ", you have been called!", 5000)
 
                 Delay(TalkDelay)
 
-                DapiESP(holder, "You have been called! ³", 5000)
+                DapiESP(talkName, "You have been called! ³", 5000)
 
                 Delay(TalkDelay)
 
@@ -653,7 +652,7 @@ Partial Public Class Form1
 
                 str.Close()
 
-                ListView1.Columns(0).Text = "New Names " & " " & ListView1.Items.Count()
+                ListView1.Columns(0).Text = "New Names  " & ListView1.Items.Count()
 
             Catch Ex As Exception
                 MessageBox.Show(Ex.Message)
@@ -675,7 +674,7 @@ Partial Public Class Form1
 
                 str3.Close()
 
-                ListView2.Columns(0).Text = "Called " & " " & ListView2.Items.Count()
+                ListView2.Columns(0).Text = "Called  " & ListView2.Items.Count()
 
             Catch Ex As Exception
                 MessageBox.Show(Ex.Message)
