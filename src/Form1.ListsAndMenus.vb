@@ -84,7 +84,7 @@ Partial Public Class Form1
                 Dim copyrowString As String = ListView2.Items(copyrow).SubItems(0).Text
                 ListView3.Items.Add(copyrowString)
                 ListView2.Items.RemoveAt(copyrow)
-                DapiSpeak("" & item.Text & " has been moved to the Winners list." & "", 5000)
+                DapiSpeak(item.Text & " has been moved to the Winners list.", 5000)
                 ListView2.Columns(0).Text = "Called  " & ListView2.Items.Count
                 ListView3.Columns(0).Text = "Winners  " & ListView3.Items.Count
             End If

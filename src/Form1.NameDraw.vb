@@ -178,11 +178,11 @@ Partial Public Class Form1
         Delay(TalkDelay)
 
         'This section reads what host has written and looks for the correct start game message to verify host
-        Dim startstring As Object = New String(ControlChars.NullChar, 32678)
+        Dim startstring As String = New String(ControlChars.NullChar, 32678)
         ' The buffer handed to DapiGetText is 32678 null characters, and its length is passed
         ' alongside it; the returned text replaces the whole RichTextBox, so Lines always holds
         ' the latest read.
-        RichTextBox1.Text = DapiGetText(CStr(startstring), Len(startstring), 5000)
+        RichTextBox1.Text = DapiGetText(startstring, Len(startstring), 5000)
 
         Dim linestring As String
 
@@ -196,26 +196,20 @@ Partial Public Class Form1
             If startgameindex <> -1 Then
 
                 ' The host name is the text before the first colon, e.g. "Sam: ** Name Caller...
-                ' **" gives "Sam"; Substring(0) returns that text unchanged.
+                ' **" gives "Sam".
                 Dim wnameOriginal() As String = linestring.Split(":")
-                Dim wname As String = wnameOriginal(0).Substring(0)
-
-                Dim found As Boolean = False
-                Dim tryString As String = wname
+                Dim wname As String = wnameOriginal(0)
 
                 ' Save the prize draw host
-                My.Settings.PrizeDrawHost = tryString
+                My.Settings.PrizeDrawHost = wname
                 My.Settings.Save()
 
-                DapiSpeak("Your Host is " & tryString, 5000)
+                DapiSpeak("Your Host is " & wname, 5000)
                 Delay(TalkDelay)
 
-                ' wname and tryString are always equal here, so the loop always stops at the first
-                ' banner line found, and only one host is saved and announced.
-                If wname = tryString Then
-                    found = True
-                    Exit For
-                End If
+                ' The loop stops at the first banner line found, so only one host is saved and
+                ' announced.
+                Exit For
 
             End If
         Next
@@ -251,8 +245,8 @@ Partial Public Class Form1
         btnAskForRegisters.Select()
 
         ' Read the RichTextBox
-        Dim startstring As Object = New String(ControlChars.NullChar, 32678)
-        RichTextBox1.Text = DapiGetText(CStr(startstring), Len(startstring), 5000)
+        Dim startstring As String = New String(ControlChars.NullChar, 32678)
+        RichTextBox1.Text = DapiGetText(startstring, Len(startstring), 5000)
 
         Dim linestring As String
 
@@ -298,26 +292,25 @@ Partial Public Class Form1
                     Dim wname As String = wnameOriginal(0).Substring(9)
 
                     Dim found As Boolean = False
-                    Dim tryString As String = wname
 
                     ' A name already waiting, called or won is not added again. The comparison is
                     ' exact and case-sensitive, so "bob" and "Bob" count as different players.
                     For i As Integer = 0 To ListView1.Items.Count - 1
-                        If ListView1.Items(i).Text = tryString Then
+                        If ListView1.Items(i).Text = wname Then
                             found = True
                             Exit For
                         End If
                     Next
 
                     For i As Integer = 0 To ListView2.Items.Count - 1
-                        If ListView2.Items(i).Text = tryString Then
+                        If ListView2.Items(i).Text = wname Then
                             found = True
                             Exit For
                         End If
                     Next
 
                     For i As Integer = 0 To ListView3.Items.Count - 1
-                        If ListView3.Items(i).Text = tryString Then
+                        If ListView3.Items(i).Text = wname Then
                             found = True
                             Exit For
                         End If
@@ -326,11 +319,11 @@ Partial Public Class Form1
                     If found = False Then
                         ' Add name to public list
                         ' Get the string to be transfered to the public list
-                        Dim NameLVItem As New ListViewItem(tryString)
+                        Dim NameLVItem As New ListViewItem(wname)
                         ListView1.Items.Add(NameLVItem)
 
                         ' The ESP must be started with the name we are going to ESP to
-                        DapiESP(tryString, "You are registered! Good Luck ´", 5000)
+                        DapiESP(wname, "You are registered! Good Luck ´", 5000)
 
                         ' The pause follows each confirmation ESP, so registering n new players
                         ' waits n times ESPDelay.
@@ -710,11 +703,11 @@ Partial Public Class Form1
 
             ' The called name moves from New Names to Called, so it can be drawn only once, and
             ' Register Players will not add it back.
-            ListView2.Items.Add((talkName))
+            ListView2.Items.Add(talkName)
             ListView1.Items.RemoveAt(randomNumber)
 
             ' Trigger DP name call here
-            DapiSpeak("" & talkName & ", you have been called!", 5000)
+            DapiSpeak(talkName & ", you have been called!", 5000)
 
             Delay(TalkDelay)
 
